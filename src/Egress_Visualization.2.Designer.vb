@@ -1,0 +1,62 @@
+Partial Class Egress_Visualization
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Chart_TotalEgress As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Chart_Rooms As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Chart_halls As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Chart_Stairwells As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Chart_Lobbies As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents HScrollBar_time As System.Windows.Forms.HScrollBar
+    Friend WithEvents Button_Load As System.Windows.Forms.Button
+    Friend WithEvents Chart_elevators As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents GroupBox_Timestep As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton_Step10 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_Step5 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton_Step1 As System.Windows.Forms.RadioButton
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents Chart_StairwellEgress As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Chart_ElevatorEgress As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Chart_BuildingEgress As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Chart_WaitingTime As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Chart_RoomEgress As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Chart_HallEgress As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Chart_LobbyEgress As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Button_LoadA As System.Windows.Forms.Button
+    Friend WithEvents HScrollBar_CarVisits As System.Windows.Forms.HScrollBar
+    Friend WithEvents Button_LoadB As System.Windows.Forms.Button
+    Friend WithEvents Label_CarVisit As System.Windows.Forms.Label
+    Friend WithEvents Label_Scale8 As System.Windows.Forms.Label
+    Friend WithEvents Label_Scale7 As System.Windows.Forms.Label
+    Friend WithEvents Label_Scale6 As System.Windows.Forms.Label
+    Friend WithEvents Label_Scale5 As System.Windows.Forms.Label
+    Friend WithEvents Label_Scale4 As System.Windows.Forms.Label
+    Friend WithEvents Label_Scale3 As System.Windows.Forms.Label
+    Friend WithEvents Label_Scale2 As System.Windows.Forms.Label
+    Friend WithEvents Label_Scale1 As System.Windows.Forms.Label
+    Friend WithEvents HScrollBar_ScaleHalls As System.Windows.Forms.HScrollBar
+    Friend WithEvents HScrollBar_ScaleRooms As System.Windows.Forms.HScrollBar
+    Friend WithEvents HScrollBar_ScaleLobbies As System.Windows.Forms.HScrollBar
+    Friend WithEvents HScrollBar_ScaleStairwells As System.Windows.Forms.HScrollBar
+    Friend WithEvents GroupBox_FlowDensityScale As System.Windows.Forms.GroupBox
+    Friend WithEvents Button_InputParameters As System.Windows.Forms.Button
+    Friend WithEvents Button_RunEgress As System.Windows.Forms.Button
+    Friend WithEvents Timer_RunEgress As System.Windows.Forms.Timer
+    Friend WithEvents HScrollBar_ScaleStairwellEgress As System.Windows.Forms.HScrollBar
+    Friend WithEvents HScrollBar_ScaleElevatorEgress As System.Windows.Forms.HScrollBar
+    Friend WithEvents HScrollBar_ScaleBuildingEgress As System.Windows.Forms.HScrollBar
+    Friend WithEvents HScrollBar_ScaleRoomEgress As System.Windows.Forms.HScrollBar
+    Friend WithEvents HScrollBar_HallEgressTime As System.Windows.Forms.HScrollBar
+    Friend WithEvents HScrollBar_ScaleWaitingTime As System.Windows.Forms.HScrollBar
+    Friend WithEvents HScrollBar_ScaleLobbyEgress As System.Windows.Forms.HScrollBar
+    Friend WithEvents Button_Clear As System.Windows.Forms.Button
+    Friend WithEvents Button_InputParametersTwo As System.Windows.Forms.Button
+    Friend WithEvents Label_People As System.Windows.Forms.Label
+    Friend WithEvents Label_time As System.Windows.Forms.Label
+    Friend WithEvents TextBox_People As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Time As System.Windows.Forms.TextBox
+    Friend WithEvents Label_StairwellsB As System.Windows.Forms.Label
+    Friend WithEvents TextBox_StairwellsB As System.Windows.Forms.TextBox
+
+End Class
