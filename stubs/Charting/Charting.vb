@@ -117,8 +117,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Inherits Collection(Of DataPoint)
 
         Public Function AddY(y As Double) As Integer
-            Add(New DataPoint(0, y))
-            Return Count - 1
+            Return AddXY(0, y)
         End Function
 
         Public Function AddXY(x As Double, y As Double) As Integer
