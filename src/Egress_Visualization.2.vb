@@ -37,10 +37,8 @@ Partial Public Class Egress_Visualization
             Try
                 cst = File.OpenText(openstr)
             Catch ex As Exception
-                If TypeOf ex Is IOException Then
-                    MsgBox("Problem with the file. Check it. It may be open, invalid or corrupted.")
-                    Return
-                End If
+                MsgBox("Problem with the file. Check it. It may be open, invalid or corrupted.")
+                Return
             End Try
         End If
 
@@ -75,6 +73,7 @@ Partial Public Class Egress_Visualization
         Chart_Rooms.Series(0).Points.Clear()
         Chart_halls.Series(0).Points.Clear()
         Dim inputstr As String = cst.ReadToEnd
+        cst.Close()
 
         arr1 = inputstr.Split(Environment.NewLine)
 

@@ -35,12 +35,9 @@ Partial Public Class Egress_Visualization
             Try
                 filehandle = File.OpenText(filename)
             Catch ex2 As Exception
-                ' Only an IOException stops the load with a message.
-                If TypeOf ex2 Is IOException Then
-                    MsgBox("Problem with the file. Check it. It may be open, invalid or corrupted.")
-                    errorloading = True
-                    Exit Sub
-                End If
+                MsgBox("Problem with the file. Check it. It may be open, invalid or corrupted.")
+                errorloading = True
+                Exit Sub
             End Try
 
             Dim count1, height1 As Long
@@ -48,6 +45,7 @@ Partial Public Class Egress_Visualization
 
             'Read file and put contents into strarray2 array 
             Dim text1 As String = filehandle.ReadToEnd()
+            filehandle.Close()
             ' CChar keeps only the first character of Environment.NewLine, so with CR LF endings
             ' every piece after the first starts with a line feed. Val skips that character, but
             ' text comparisons see it in column 0.

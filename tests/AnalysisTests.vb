@@ -40,6 +40,8 @@ Public Class AnalysisTests
             ClickAndOpen(form.Button_LoadA, Nothing)
             Assert.False(form.Button_LoadB.Visible)
             Assert.False(form.Chart_BuildingEgress.Visible)
+            Assert.Equal(VisualizationTests.Refused, ClickOpenAndRead(form.Button_LoadA, "/proc/sys/vm/drop_caches"))
+            Assert.False(form.Button_LoadB.Visible)
 
             ClickAndOpen(form.Button_LoadA, ResultFile.Write(2, 3, 40, 2))
             Assert.True(form.Button_LoadB.Visible)

@@ -19,19 +19,20 @@ Friend Module Driver
 
     ' Clicks the button and picks the file in the dialog it opens; Nothing cancels the dialog.
     Friend Sub ClickAndOpen(button As Button, path As String)
-        Answer(button, Sub(dialog)
-                           If path IsNot Nothing Then Find(Of ComboBox)(dialog, Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                           Find(Of Button)(dialog, Function(b) b.Text.Replace("&", "") = If(path Is Nothing, "Cancel", "Open")).PerformClick()
-                       End Sub)
+        Answer(button, Sub(dialog) Choose(dialog, path))
     End Sub
 
     ' Clicks the button and returns the text of the message box that it shows.
     Friend Function ClickAndRead(button As Button) As String
         Dim text As String = Nothing
-        Answer(button, Sub(box)
-                           text = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
-                           box.Close()
-                       End Sub)
+        Answer(button, Sub(box) text = Read(box))
+        Return text
+    End Function
+
+    ' Clicks the button, picks the file and returns the text of the message box that follows.
+    Friend Function ClickOpenAndRead(button As Button, path As String) As String
+        Dim text As String = Nothing
+        Answer(button, Sub(dialog) Choose(dialog, path), Sub(box) text = Read(box))
         Return text
     End Function
 
@@ -41,17 +42,32 @@ Friend Module Driver
         GetType(ScrollBar).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, {New ScrollEventArgs(ScrollEventType.ThumbPosition, value)})
     End Sub
 
-    Private Sub Answer(button As Button, reply As Action(Of Form))
+    Private Sub Choose(dialog As Form, path As String)
+        If path IsNot Nothing Then Find(Of ComboBox)(dialog, Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+        Find(Of Button)(dialog, Function(b) b.Text.Replace("&", "") = If(path Is Nothing, "Cancel", "Open")).PerformClick()
+    End Sub
+
+    Private Function Read(box As Form) As String
+        Read = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+        box.Close()
+    End Function
+
+    ' Each reply answers the next new form on top, in turn.
+    Private Sub Answer(button As Button, ParamArray replies As Action(Of Form)())
         Dim before = Application.OpenForms.Count
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   If Application.OpenForms.Count <= before Then Return
-                                   timer.Stop()
-                                   reply(Application.OpenForms(Application.OpenForms.Count - 1))
-                               End Sub
-        timer.Start()
-        button.PerformClick()
-        timer.Dispose()
+        Dim answered As New List(Of Form)
+        Using timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       If Application.OpenForms.Count <= before Then Return
+                                       Dim top = Application.OpenForms(Application.OpenForms.Count - 1)
+                                       If answered.Contains(top) Then Return
+                                       answered.Add(top)
+                                       If answered.Count = replies.Length Then timer.Stop()
+                                       replies(answered.Count - 1)(top)
+                                   End Sub
+            timer.Start()
+            button.PerformClick()
+        End Using
     End Sub
 
     Private Function Find(Of T As Control)(parent As Control, match As Func(Of T, Boolean)) As T

@@ -11,6 +11,8 @@ Imports Xunit
 ' 2 flights * (1.5 - 0.3) * 2 stairs * 2.5 + 2 * 1.5 ^ 2 = 16.5.
 Public Class VisualizationTests
 
+    Friend Const Refused = "Problem with the file. Check it. It may be open, invalid or corrupted."
+
     Friend Shared Function Ys(chart As Chart, Optional series As Integer = 0) As Double()
         Return chart.Series(series).Points.Select(Function(p) Math.Round(p.YValues(0), 6)).ToArray()
     End Function
@@ -47,6 +49,9 @@ Public Class VisualizationTests
             ClickAndOpen(form.Button_Load, Nothing)
             Assert.False(form.Chart_Rooms.Visible)
             Assert.Equal(0, form.Chart_Rooms.Series(0).Points.Count)
+            ' Nobody may read this file: the load stops with a message.
+            Assert.Equal(Refused, ClickOpenAndRead(form.Button_Load, "/proc/sys/vm/drop_caches"))
+            Assert.False(form.Chart_Rooms.Visible)
 
             ClickAndOpen(form.Button_Load, ResultFile.Write(2, 3, 40, 2))
             Assert.True(form.Chart_Rooms.Visible)
