@@ -261,8 +261,9 @@ Partial Public Class Egress_Visualization
                     ' Only the first row of a transit run does the work. It scans forward to the
                     ' first row with another status, then spreads the change in destination evenly
                     ' across the run. For example, a destination change from 1 to 21 over rows 100
-                    ' to 110 adds 2 per row.
-                    If EL_Stat(i, j - 1) <> 2 Then
+                    ' to 110 adds 2 per row. A run that starts in row 0 has no row before it to
+                    ' start from, so it keeps location 0.
+                    If j > 0 AndAlso EL_Stat(i, j - 1) <> 2 Then
                         nextstop = j
                         Do Until EL_Stat(i, nextstop) <> 2
                             nextstop = nextstop + 1
@@ -279,7 +280,7 @@ Partial Public Class Egress_Visualization
                 ElseIf EL_Stat(i, j) = 3 Then
                     EL_Loc(i, j) = El_Dest(i, j)
                 ElseIf EL_Stat(i, j) = 4 Then
-                    If EL_Stat(i, (j - 1)) <> 4 Then
+                    If j > 0 AndAlso EL_Stat(i, (j - 1)) <> 4 Then
                         Dim nextstop As Integer
                         nextstop = j
                         Do Until EL_Stat(i, nextstop) <> 4

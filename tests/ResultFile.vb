@@ -48,6 +48,18 @@ Friend Module ResultFile
         Return path
     End Function
 
+    ' Rewrites one column of every data line: cell(row, old value) gives the new value.
+    Friend Function Edit(path As String, column As Integer, cell As Func(Of Integer, String, String)) As String
+        Dim lines = File.ReadAllLines(path)
+        For r = 30 To lines.Length - 1
+            Dim cells = lines(r).Split(","c)
+            cells(column) = cell(r - 30, cells(column))
+            lines(r) = String.Join(",", cells)
+        Next
+        File.WriteAllText(path, String.Join(vbLf, lines) & vbLf)
+        Return path
+    End Function
+
     ' Line 1 the floors, 10 the stairs, 11 stair width, 12 flights per floor, 15 tread depth, 22 the cars.
     Private Function Parameter(p As Integer, floors As Integer, elevators As Integer, stairs As Integer) As String
         Select Case p

@@ -98,6 +98,17 @@ Public Class VisualizationTests
             ' Recall, transit up, loading at the destination, transit down, unloading, standby.
             Assert.Equal({1, 1.4, 3, 3, 2.6, 1, 1, 1}, positions)
         End Using
+
+        ' Both cars in transit in the first row: the file loads, and the later runs still move.
+        Dim path = ResultFile.Write(2, 3, 40, 2)
+        ResultFile.Edit(path, 2, Function(r, cell) If(r = 0, "In transit to evac floor", cell))
+        ResultFile.Edit(path, 5, Function(r, cell) If(r = 0, "In Transit to base floor", cell))
+        Using form = OpenForm()
+            ClickAndOpen(form.Button_Load, path)
+            Assert.Equal("78", form.TextBox_People.Text)
+            ScrollTo(form.HScrollBar_time, 7)
+            Assert.Equal({2.2, 2}, Ys(form.Chart_elevators))
+        End Using
     End Sub
 
     <Fact>
