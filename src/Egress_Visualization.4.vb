@@ -9,9 +9,9 @@ Partial Public Class Egress_Visualization
     Private Sub LoadEgressAnalysisFile(ByVal SeriesNumber As Integer)
         Dim filehandle As StreamReader = Nothing
 
-        ' flrs3 is zeroed on every load and set again only for series 1. After a series 0 load,
-        ' the axis maxima and the waiting-time scroll handler therefore cover series 0 alone.
-        flrs3 = 0
+        ' flrs3 is zeroed while series 1 holds no points, and set again only by a series 1 load, so a
+        ' series 0 load keeps the second run's floor count for the axes and the waiting-time handler.
+        If Chart_WaitingTime.Series(1).Points.Count = 0 Then flrs3 = 0
 
         'This subrutine obtains egress time data for building
         'Occupant tracking visualization
@@ -123,10 +123,10 @@ Partial Public Class Egress_Visualization
                 Next
             Next
 
-            ' maxheight1 is the last row index. maxwidth caps the waiting-interval slots per floor
-            ' at 50.
+            ' maxheight1 is the last row index. A floor's lobby can change at most once per row, so
+            ' maxwidth gives every change a slot, and at least the 50 slots that the car-visit bar reads.
             Dim maxheight1 As Integer = height1 - 1
-            Dim maxwidth As Integer = 50
+            Dim maxwidth As Integer = Math.Max(50, maxheight1)
 
             ' Each dimension gets one extra slot so floors can be indexed from 1.
             ReDim Lobbies2(flrsX, maxheight1 + 1)

@@ -113,6 +113,13 @@ Public Class AnalysisTests
             Assert.Equal(Minutes(0, 3, 0), Ys(form.Chart_WaitingTime, 0))
             ScrollTo(form.HScrollBar_CarVisits, 4)
             Assert.Equal(Minutes(0, 0, 0), Ys(form.Chart_WaitingTime, 0))
+
+            ' A again, now with lobby 2 changing every second row, 54 times: B still follows the slider.
+            ClickAndOpen(form.Button_LoadA, ResultFile.Edit(ResultFile.Write(1, 2, 110, 1), 4, Function(r, cell) ((r \ 2) Mod 2).ToString()))
+            ScrollTo(form.HScrollBar_CarVisits, 2)
+            Assert.Equal(Minutes(0, 1), Ys(form.Chart_WaitingTime, 1))
+            ScrollTo(form.HScrollBar_CarVisits, 49)
+            Assert.Equal(Minutes(0, 1), Ys(form.Chart_WaitingTime, 0))
         End Using
     End Sub
 
