@@ -21,8 +21,7 @@ Partial Public Class Egress_Visualization
             Chart_Stairwells.Series(0).Points(i - 1).YValues = {Stairs(i, HScrollBar_time.Value)}
             ' Density is count / stairarea, banded in steps of 0.5 up to 4. For example, 30
             ' occupants with stairarea 12 gives 2.5, which fails the > 2.5 test of the Yellow band
-            ' and lands in Lime. A density of 0 or below takes LightCyan, while one above 4
-            ' matches no branch, so the point keeps its colour from the previous time step.
+            ' and lands in Lime. A density of 0 or below takes LightCyan, and one above 3.5 takes Red.
             If Stairs(i, HScrollBar_time.Value) / stairarea <= 0.5 Then 'Color
                 Chart_Stairwells.Series(0).Points(i - 1).Color = Color.LightCyan
             ElseIf Stairs(i, HScrollBar_time.Value) / stairarea > 0.5 And Stairs(i, HScrollBar_time.Value) / stairarea <= 1 Then
@@ -37,7 +36,7 @@ Partial Public Class Egress_Visualization
                 Chart_Stairwells.Series(0).Points(i - 1).Color = Color.Yellow
             ElseIf Stairs(i, HScrollBar_time.Value) / stairarea > 3 And Stairs(i, HScrollBar_time.Value) / stairarea <= 3.5 Then
                 Chart_Stairwells.Series(0).Points(i - 1).Color = Color.Orange
-            ElseIf Stairs(i, HScrollBar_time.Value) / stairarea > 3.5 And Stairs(i, HScrollBar_time.Value) / stairarea <= 4 Then
+            ElseIf Stairs(i, HScrollBar_time.Value) / stairarea > 3.5 Then
                 Chart_Stairwells.Series(0).Points(i - 1).Color = Color.Red
             End If
         Next
