@@ -91,7 +91,7 @@ Partial Public Class Egress_Visualization
         HScrollBar_ScaleRoomEgress.Visible = False
         HScrollBar_ScaleStairwellEgress.Visible = False
         HScrollBar_ScaleWaitingTime.Visible = False
-        HScrollBar_HallEgressTime.Visible = False
+        HScrollBar_ScaleHallEgress.Visible = False
         HScrollBar_CarVisits.Visible = False
         Label_CarVisit.Visible = False
         Button_LoadB.Visible = False
@@ -112,7 +112,7 @@ Partial Public Class Egress_Visualization
         TextBox_ElevatorsA.Visible = False
         TextBox_ElevatorsB.Visible = False
 
-        Label_BuilidingA.Visible = False
+        Label_BuildingA.Visible = False
         Label_BuildingB.Visible = False
         Label_StairwellsA.Visible = False
         Label_StairwellsB.Visible = False

@@ -47,7 +47,7 @@ Partial Class Egress_Visualization
     Friend WithEvents HScrollBar_ScaleElevatorEgress As System.Windows.Forms.HScrollBar
     Friend WithEvents HScrollBar_ScaleBuildingEgress As System.Windows.Forms.HScrollBar
     Friend WithEvents HScrollBar_ScaleRoomEgress As System.Windows.Forms.HScrollBar
-    Friend WithEvents HScrollBar_HallEgressTime As System.Windows.Forms.HScrollBar
+    Friend WithEvents HScrollBar_ScaleHallEgress As System.Windows.Forms.HScrollBar
     Friend WithEvents HScrollBar_ScaleWaitingTime As System.Windows.Forms.HScrollBar
     Friend WithEvents HScrollBar_ScaleLobbyEgress As System.Windows.Forms.HScrollBar
     Friend WithEvents Button_Clear As System.Windows.Forms.Button

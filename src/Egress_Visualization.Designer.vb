@@ -118,7 +118,7 @@ Partial Class Egress_Visualization
         Me.TextBox_ElevatorsA = New System.Windows.Forms.TextBox()
         Me.Label_BuildingB = New System.Windows.Forms.Label()
         Me.TextBox_BuildingB = New System.Windows.Forms.TextBox()
-        Me.Label_BuilidingA = New System.Windows.Forms.Label()
+        Me.Label_BuildingA = New System.Windows.Forms.Label()
         Me.Label_Time2 = New System.Windows.Forms.Label()
         Me.TextBox_BuildingA = New System.Windows.Forms.TextBox()
         Me.TextBox_Time2 = New System.Windows.Forms.TextBox()
@@ -129,7 +129,7 @@ Partial Class Egress_Visualization
         Me.HScrollBar_ScaleElevatorEgress = New System.Windows.Forms.HScrollBar()
         Me.HScrollBar_ScaleBuildingEgress = New System.Windows.Forms.HScrollBar()
         Me.HScrollBar_ScaleRoomEgress = New System.Windows.Forms.HScrollBar()
-        Me.HScrollBar_HallEgressTime = New System.Windows.Forms.HScrollBar()
+        Me.HScrollBar_ScaleHallEgress = New System.Windows.Forms.HScrollBar()
         Me.HScrollBar_ScaleWaitingTime = New System.Windows.Forms.HScrollBar()
         Me.HScrollBar_ScaleLobbyEgress = New System.Windows.Forms.HScrollBar()
         Me.Button_Clear = New System.Windows.Forms.Button()
@@ -842,7 +842,7 @@ Partial Class Egress_Visualization
         Me.TabPage2.Controls.Add(Me.TextBox_ElevatorsA)
         Me.TabPage2.Controls.Add(Me.Label_BuildingB)
         Me.TabPage2.Controls.Add(Me.TextBox_BuildingB)
-        Me.TabPage2.Controls.Add(Me.Label_BuilidingA)
+        Me.TabPage2.Controls.Add(Me.Label_BuildingA)
         Me.TabPage2.Controls.Add(Me.Label_Time2)
         Me.TabPage2.Controls.Add(Me.TextBox_BuildingA)
         Me.TabPage2.Controls.Add(Me.TextBox_Time2)
@@ -853,7 +853,7 @@ Partial Class Egress_Visualization
         Me.TabPage2.Controls.Add(Me.HScrollBar_ScaleElevatorEgress)
         Me.TabPage2.Controls.Add(Me.HScrollBar_ScaleBuildingEgress)
         Me.TabPage2.Controls.Add(Me.HScrollBar_ScaleRoomEgress)
-        Me.TabPage2.Controls.Add(Me.HScrollBar_HallEgressTime)
+        Me.TabPage2.Controls.Add(Me.HScrollBar_ScaleHallEgress)
         Me.TabPage2.Controls.Add(Me.HScrollBar_ScaleWaitingTime)
         Me.TabPage2.Controls.Add(Me.HScrollBar_ScaleLobbyEgress)
         Me.TabPage2.Controls.Add(Me.Button_Clear)
@@ -966,15 +966,15 @@ Partial Class Egress_Visualization
         Me.TextBox_BuildingB.TabIndex = 50
         Me.TextBox_BuildingB.Visible = False
         '
-        'Label_BuilidingA
+        'Label_BuildingA
         '
-        Me.Label_BuilidingA.AutoSize = True
-        Me.Label_BuilidingA.Location = New System.Drawing.Point(694, 10)
-        Me.Label_BuilidingA.Name = "Label_BuilidingA"
-        Me.Label_BuilidingA.Size = New System.Drawing.Size(14, 13)
-        Me.Label_BuilidingA.TabIndex = 49
-        Me.Label_BuilidingA.Text = "A"
-        Me.Label_BuilidingA.Visible = False
+        Me.Label_BuildingA.AutoSize = True
+        Me.Label_BuildingA.Location = New System.Drawing.Point(694, 10)
+        Me.Label_BuildingA.Name = "Label_BuildingA"
+        Me.Label_BuildingA.Size = New System.Drawing.Size(14, 13)
+        Me.Label_BuildingA.TabIndex = 49
+        Me.Label_BuildingA.Text = "A"
+        Me.Label_BuildingA.Visible = False
         '
         'Label_Time2
         '
@@ -1075,16 +1075,16 @@ Partial Class Egress_Visualization
         Me.HScrollBar_ScaleRoomEgress.TabIndex = 38
         Me.HScrollBar_ScaleRoomEgress.Value = 3
         '
-        'HScrollBar_HallEgressTime
+        'HScrollBar_ScaleHallEgress
         '
-        Me.HScrollBar_HallEgressTime.LargeChange = 1
-        Me.HScrollBar_HallEgressTime.Location = New System.Drawing.Point(462, 699)
-        Me.HScrollBar_HallEgressTime.Maximum = 20
-        Me.HScrollBar_HallEgressTime.Minimum = 1
-        Me.HScrollBar_HallEgressTime.Name = "HScrollBar_HallEgressTime"
-        Me.HScrollBar_HallEgressTime.Size = New System.Drawing.Size(26, 13)
-        Me.HScrollBar_HallEgressTime.TabIndex = 37
-        Me.HScrollBar_HallEgressTime.Value = 3
+        Me.HScrollBar_ScaleHallEgress.LargeChange = 1
+        Me.HScrollBar_ScaleHallEgress.Location = New System.Drawing.Point(462, 699)
+        Me.HScrollBar_ScaleHallEgress.Maximum = 20
+        Me.HScrollBar_ScaleHallEgress.Minimum = 1
+        Me.HScrollBar_ScaleHallEgress.Name = "HScrollBar_ScaleHallEgress"
+        Me.HScrollBar_ScaleHallEgress.Size = New System.Drawing.Size(26, 13)
+        Me.HScrollBar_ScaleHallEgress.TabIndex = 37
+        Me.HScrollBar_ScaleHallEgress.Value = 3
         '
         'HScrollBar_ScaleWaitingTime
         '

@@ -410,7 +410,7 @@ Partial Public Class Egress_Visualization
     ''' already hold at least flrs2 and flrs3 points. The scroll value must stay between slot 0 and
     ''' slot 50.
     ''' </summary>
-    Private Sub HScrollBar1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles HScrollBar_CarVisits.Scroll
+    Private Sub HScrollBar_CarVisits_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles HScrollBar_CarVisits.Scroll
 
         'Display Passenger waiting time
         For counter1 As Integer = 1 To flrs2
@@ -458,7 +458,7 @@ Partial Public Class Egress_Visualization
     ''' <summary>
     ''' Sizes strarrayInput for two series of 27 header values, and hides the scale scroll bars.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Egress_Visualization_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Initialize input arrays 
         ReDim strarrayInput(2, 27)
         'set radio button to min speed to avoid screen flickering
@@ -475,7 +475,7 @@ Partial Public Class Egress_Visualization
         HScrollBar_ScaleRoomEgress.Visible = False
         HScrollBar_ScaleStairwellEgress.Visible = False
         HScrollBar_ScaleWaitingTime.Visible = False
-        HScrollBar_HallEgressTime.Visible = False
+        HScrollBar_ScaleHallEgress.Visible = False
 
 
     End Sub

@@ -240,8 +240,8 @@ Partial Public Class Egress_Visualization
             HScrollBar_ScaleStairwellEgress.BringToFront()
             HScrollBar_ScaleWaitingTime.Visible = True
             HScrollBar_ScaleWaitingTime.BringToFront()
-            HScrollBar_HallEgressTime.Visible = True
-            HScrollBar_HallEgressTime.BringToFront()
+            HScrollBar_ScaleHallEgress.Visible = True
+            HScrollBar_ScaleHallEgress.BringToFront()
             HScrollBar_CarVisits.Visible = True
 
 
@@ -254,7 +254,7 @@ Partial Public Class Egress_Visualization
             TextBox_StairwellsB.Visible = True
             TextBox_ElevatorsA.Visible = True
             TextBox_ElevatorsB.Visible = True
-            Label_BuilidingA.Visible = True
+            Label_BuildingA.Visible = True
             Label_BuildingB.Visible = True
             Label_StairwellsA.Visible = True
             Label_StairwellsB.Visible = True

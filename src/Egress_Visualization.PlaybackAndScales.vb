@@ -4,7 +4,7 @@ Partial Public Class Egress_Visualization
 
 
     'This next function is called when the Button_InputParameters button is pressed
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button_InputParameters.Click
+    Private Sub Button_InputParameters_Click(sender As System.Object, e As System.EventArgs) Handles Button_InputParameters.Click
 
         ' Builds one line per parameter as label, tab padding, then the value; shorter labels get
         ' two tabs and longer ones get one, so the values line up in the message box.
@@ -46,7 +46,7 @@ Partial Public Class Egress_Visualization
     End Sub
 
     'This next function starts the egress process
-    Private Sub Button1_Click_1(sender As System.Object, e As System.EventArgs) Handles Button_RunEgress.Click
+    Private Sub Button_RunEgress_Click(sender As System.Object, e As System.EventArgs) Handles Button_RunEgress.Click
 
         ' The timer's Enabled flag is the only toggle state, so one button both starts and stops
         ' playback; each press takes whichever branch matches the current state.
@@ -200,10 +200,10 @@ Partial Public Class Egress_Visualization
     End Sub
 
     'See HScrollBar_ScaleLobbyEgress_Scroll code, same with a different graph
-    Private Sub HScrollBar_HallEgressTime_Scroll(sender As System.Object, e As System.Windows.Forms.ScrollEventArgs) Handles HScrollBar_HallEgressTime.Scroll
+    Private Sub HScrollBar_ScaleHallEgress_Scroll(sender As System.Object, e As System.Windows.Forms.ScrollEventArgs) Handles HScrollBar_ScaleHallEgress.Scroll
         ' Scales the hall chart's vertical axis with the same bands; only the scroll bar's Scroll
         ' event calls this, so the scale stays as it was until the user moves this bar.
-        Chart_HallEgress.ChartAreas(0).AxisY.Maximum = (5 * HScrollBar_HallEgressTime.Value)
+        Chart_HallEgress.ChartAreas(0).AxisY.Maximum = (5 * HScrollBar_ScaleHallEgress.Value)
         If Chart_HallEgress.ChartAreas(0).AxisY.Maximum <= 10 Then 'Set the major grid interval at .5
             Chart_HallEgress.ChartAreas(0).AxisY.MajorGrid.Interval = 0.5
             Chart_HallEgress.ChartAreas(0).AxisY.LabelStyle.Interval = 1

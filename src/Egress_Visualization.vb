@@ -17,7 +17,7 @@ Partial Public Class Egress_Visualization
     Friend WithEvents TextBox_ElevatorsA As System.Windows.Forms.TextBox
     Friend WithEvents Label_BuildingB As System.Windows.Forms.Label
     Friend WithEvents TextBox_BuildingB As System.Windows.Forms.TextBox
-    Friend WithEvents Label_BuilidingA As System.Windows.Forms.Label
+    Friend WithEvents Label_BuildingA As System.Windows.Forms.Label
     Friend WithEvents Label_Time2 As System.Windows.Forms.Label
     Friend WithEvents TextBox_BuildingA As System.Windows.Forms.TextBox
     Friend WithEvents TextBox_Time2 As System.Windows.Forms.TextBox

@@ -151,7 +151,7 @@ Public Class AnalysisTests
             Dim bars = {
                 (form.HScrollBar_ScaleLobbyEgress, form.Chart_LobbyEgress.ChartAreas(0).AxisY),
                 (form.HScrollBar_ScaleWaitingTime, form.Chart_WaitingTime.ChartAreas(0).AxisY),
-                (form.HScrollBar_HallEgressTime, form.Chart_HallEgress.ChartAreas(0).AxisY),
+                (form.HScrollBar_ScaleHallEgress, form.Chart_HallEgress.ChartAreas(0).AxisY),
                 (form.HScrollBar_ScaleRoomEgress, form.Chart_RoomEgress.ChartAreas(0).AxisY),
                 (form.HScrollBar_ScaleBuildingEgress, form.Chart_BuildingEgress.ChartAreas(0).AxisX),
                 (form.HScrollBar_ScaleElevatorEgress, form.Chart_ElevatorEgress.ChartAreas(0).AxisX),
