@@ -98,8 +98,8 @@ Partial Public Class Egress_Visualization
                 flrs2 = flrsX
             End If
 
-            Dim SLLA() As String = textarray1(10).Split(","c)
-            strs2 = CInt(SLLA(1))
+            Dim stairsLine() As String = textarray1(10).Split(","c)
+            strs2 = CInt(stairsLine(1))
 
             'Store building geometry data into strarrayInput for Occupant 1 only
             For count2 = 1 To 27
@@ -218,7 +218,7 @@ Partial Public Class Egress_Visualization
             'This section of the code measures waiting time for this floor
             'waiting time is measured from when a call asking for a ride is first placed to
             'when this ride is granted by the assigned elevator. 
-            Dim timescanerEE As Integer
+            Dim carVisit As Integer
             Dim WaitTimer As Integer
             'Increase counter by 1 when a change is detected
 
@@ -228,17 +228,17 @@ Partial Public Class Egress_Visualization
                 ' values 0, 0, 0, 3, 3, 2 the timer goes to 1, then 2; 2 is stored in slot 1; the
                 ' timer goes to 1 again; 1 is stored in slot 2. The run after the last change is
                 ' never stored, and floor 1 records nothing because its lobby values stay 0.
-                timescanerEE = 1
+                carVisit = 1
                 WaitTimer = 0
                 For counter1 = 1 To maxheight1
                     If Lobbies2(counter2, counter1) <> Lobbies2(counter2, counter1 - 1) Then
                         'Store WaitTimer
                         If SeriesNumber = 0 Then
-                            WaitingTime2(counter2, timescanerEE) = WaitTimer
+                            WaitingTime2(counter2, carVisit) = WaitTimer
                         ElseIf SeriesNumber = 1 Then
-                            waitingtime3(counter2, timescanerEE) = WaitTimer
+                            waitingtime3(counter2, carVisit) = WaitTimer
                         End If
-                        timescanerEE = timescanerEE + 1
+                        carVisit = carVisit + 1
                         WaitTimer = 0
                     Else
                         WaitTimer = WaitTimer + 1

@@ -26,7 +26,7 @@ Partial Public Class Egress_Visualization
         Dim elvctr As Double
 
         Dim openstr As String = OpenFile()
-        Dim cst As StreamReader
+        Dim filehandle As StreamReader
         Dim arr() As String
         Dim arr1() As String
 
@@ -35,7 +35,7 @@ Partial Public Class Egress_Visualization
             Return
         Else
             Try
-                cst = File.OpenText(openstr)
+                filehandle = File.OpenText(openstr)
             Catch ex As Exception
                 MsgBox("Problem with the file. Check it. It may be open, invalid or corrupted.")
                 Return
@@ -72,8 +72,8 @@ Partial Public Class Egress_Visualization
         Chart_Stairwells.Series(0).Points.Clear()
         Chart_Rooms.Series(0).Points.Clear()
         Chart_halls.Series(0).Points.Clear()
-        Dim inputstr As String = cst.ReadToEnd
-        cst.Close()
+        Dim inputstr As String = filehandle.ReadToEnd
+        filehandle.Close()
 
         arr1 = inputstr.Split(Environment.NewLine)
 
